@@ -71,6 +71,8 @@ Public Class Form_GP4401CHSAMPLE
 
         ' Uses the default instance of Form_BROWSEINI, and reads strIniFilePath and
         ' SelectChannelNo from that same instance below.
+        ' Mono's ShowDialog keeps that instance's last answer; cleared so that only OK goes on.
+        Form_BROWSEINI.DialogResult = Windows.Forms.DialogResult.None
         Select Case Form_BROWSEINI.ShowDialog(Me)
             Case Windows.Forms.DialogResult.OK
                 m_strIniFilePath = Form_BROWSEINI.strIniFilePath
