@@ -12,17 +12,14 @@ Public Class JobTests
     <Fact>
     Public Sub LicenceCancelClosesBeforeTheDeviceOpens()
         Using s = Session.Start(Sub(x) x.AcceptLicence = False)
-            Assert.True(s.Form.IsDisposed)
+            Assert.True(s.Closed())
             Assert.Equal(0, s.SettingsShown)
-            Assert.False(s.Video.IsOpen)
         End Using
     End Sub
 
     <Fact>
-    Public Sub SettingsFilePickedWithBrowseOpensChannelAndFillsControls()
-        Dim ini = TempIni("[Video]", "Trigger=1", "Offset=10", "Exposure=1200", "BinarizeMode=0", "Threshold=100")
+    Public Sub SampleFilePickedWithBrowseOpensChannelAndFillsControls()
         Using s = Session.Start(Sub(x)
-                                    x.IniPath = ini
                                     x.Browse = True
                                     x.Channel = 2
                                 End Sub)
@@ -37,9 +34,7 @@ Public Class JobTests
     <Fact>
     Public Sub EmptyPathClosesTheProgram()
         Using s = Session.Start(Sub(x) x.IniPath = "")
-            s.Pump(Function() s.Form.IsDisposed)
-            Assert.True(s.Form.IsDisposed)
-            Assert.False(s.Video.IsOpen)
+            Assert.True(s.Closed())
         End Using
     End Sub
 
@@ -155,9 +150,7 @@ Public Class JobTests
         Using s = Session.Start()
             s.CloseSettings = True
             s.Form.ButtonReLoadIni.PerformClick()
-            s.Pump(Function() s.Form.IsDisposed)
-            Assert.True(s.Form.IsDisposed)
-            Assert.False(s.Video.IsOpen)
+            Assert.True(s.Closed())
         End Using
     End Sub
 
@@ -239,7 +232,7 @@ Public Class JobTests
         Using s = Session.Start()
             Assert.True(s.Video.IsOpen)
             s.Form.Close()
-            Assert.False(s.Video.IsOpen)
+            Assert.True(s.Closed())
         End Using
     End Sub
 End Class

@@ -21,6 +21,7 @@ Public Class Session
     Public ReadOnly Messages As New List(Of String)
     Public SettingsShown As Integer
     Private ReadOnly m_timer As New Timer With {.Interval = 50}
+    Private ReadOnly m_context As New WindowsFormsSynchronizationContext
     Private m_browsed As Boolean
 
     Public Shared Function Start(Optional setup As Action(Of Session) = Nothing) As Session
@@ -45,6 +46,12 @@ Public Class Session
         Loop
     End Sub
 
+    ' Whether the program has closed, with the device closed too.
+    Public Function Closed() As Boolean
+        Pump(Function() Form.IsDisposed)
+        Return Form.IsDisposed AndAlso Not Video.IsOpen
+    End Function
+
     ' Grabs one frame and gives its mean pixel value.
     Public Function GrabMean() As Double
         Form.ButtonGrabOne.PerformClick()
@@ -54,14 +61,16 @@ Public Class Session
     ' Acts after this tick, as a click does, and answers nothing more until then.
     Private Sub Later(dialog As Form, act As Action)
         m_timer.Stop()
-        dialog.BeginInvoke(Sub()
-                               m_timer.Start()
-                               act()
-                           End Sub)
+        m_context.Post(Sub(state)
+                           m_timer.Start()
+                           If dialog.Visible Then act()
+                       End Sub, Nothing)
     End Sub
 
+    ' Answers each open dialog that is still waiting for an answer; an unexpected one is noted in
+    ' Messages and closed.
     Private Sub Answer(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).ToArray()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal AndAlso x.DialogResult = DialogResult.None).ToArray()
             If TypeOf f Is dialogLicence Then
                 Dim licence = DirectCast(f, dialogLicence)
                 Later(f, AddressOf If(AcceptLicence, licence.ButtonOK, licence.ButtonCancel).PerformClick)
@@ -71,21 +80,22 @@ Public Class Session
                     Later(f, AddressOf f.Close)
                 ElseIf Browse AndAlso Not m_browsed Then
                     m_browsed = True
+                    settings.TextBoxPath.Text = ""
                     Later(f, AddressOf settings.ButtonBrowse.PerformClick)
-                ElseIf Not Browse OrElse settings.TextBoxPath.Text = IniPath Then
+                ElseIf Not Browse OrElse settings.TextBoxPath.Text <> "" Then
                     SettingsShown += 1
                     If Not Browse Then settings.TextBoxPath.Text = IniPath
                     Dim channels = {settings.RadioButtonCH0, settings.RadioButtonCH1, settings.RadioButtonCH2, settings.RadioButtonCH3}
                     channels(Channel).Checked = True
                     Later(f, AddressOf settings.ButtonOK.PerformClick)
                 End If
-            ElseIf f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(Field(f, "msgbox_text"))
-                Later(f, AddressOf f.Close)
-            ElseIf f.GetType().Name = "DialogForm" Then
+            ElseIf f.GetType().Name = "DialogForm" AndAlso (TypeOf Field(f, "owner") Is OpenFileDialog OrElse SaveAs.Count > 0) Then
                 Dim dialog As FileDialog = Field(f, "owner")
                 DirectCast(Field(dialog, "fileNameComboBox", GetType(FileDialog)), ComboBox).Text = If(TypeOf dialog Is OpenFileDialog, IniPath, SaveAs.Dequeue())
                 Later(f, AddressOf DirectCast(Field(dialog, "openSaveButton", GetType(FileDialog)), Button).PerformClick)
+            Else
+                Messages.Add(If(f.GetType().Name = "MessageBoxForm", Field(f, "msgbox_text"), f.Text))
+                Later(f, Sub() f.DialogResult = DialogResult.OK)
             End If
         Next
     End Sub
