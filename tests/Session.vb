@@ -34,7 +34,7 @@ Public Class Session
         Return s
     End Function
 
-    Public Shared Function Field(target As Object, name As String, Optional type As Type = Nothing) As Object
+    Private Shared Function Field(target As Object, name As String, Optional type As Type = Nothing) As Object
         Return If(type, target.GetType()).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 
