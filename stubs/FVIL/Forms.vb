@@ -57,7 +57,7 @@ Namespace FVIL.Forms
             Using bmp = m_image.ToBitmap()
                 e.Graphics.DrawImage(bmp, 0, 0, w, h)
             End Using
-            If Display.OverlayAscope.Enable AndAlso Display.OverlayAscope.Active Then
+            If Display.OverlayAscope.Enable AndAlso Display.OverlayAscope.Active AndAlso w > 1 Then
                 ' The profile of the middle row: the higher the value, the higher the line.
                 Dim top = If(m_image.Binary, 1, 255)
                 Dim points(w - 1) As PointF
