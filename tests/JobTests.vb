@@ -3,8 +3,13 @@ Imports Xunit
 ' One test a job of the program, then the branches those jobs rest on.
 Public Class JobTests
 
+    ' A new path in the temporary folder, ending in ext.
+    Private Shared Function TempPath(ext As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ext)
+    End Function
+
     Private Shared Function TempIni(ParamArray lines As String()) As String
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".ini")
+        Dim path = TempPath(".ini")
         IO.File.WriteAllLines(path, lines)
         Return path
     End Function
@@ -158,7 +163,7 @@ Public Class JobTests
     Public Sub SaveImageWritesEachFormat()
         Using s = Session.Start()
             s.GrabMean()
-            Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))).FullName
+            Dim folder = IO.Directory.CreateDirectory(TempPath("")).FullName
             For Each ext In {".bmp", ".dib", ".png", ".jpg", ".jpeg", ".tif", ".tiff"}
                 s.SaveAs.Enqueue(IO.Path.Combine(folder, "x" & ext))
                 s.Form.ButtonSaveImage.PerformClick()
@@ -179,7 +184,7 @@ Public Class JobTests
         Using s = Session.Start()
             s.Form.ComboBoxBinarizeMode.SelectedIndex = 1
             s.GrabMean()
-            s.SaveAs.Enqueue(IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".jpg"))
+            s.SaveAs.Enqueue(TempPath(".jpg"))
             s.Form.ButtonSaveImage.PerformClick()
             Assert.Contains("code=21", s.Messages.Single())
             Assert.Contains("Raw 形式で保存してください。", s.Messages.Single())
