@@ -12,7 +12,7 @@ Public Class Form_BROWSEINI
     '/////Browse ボタン押下時処理//////////////////////////////////////////////
     Private Sub ButtonBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowse.Click
         OpenFileDialog1.Filter = "iniファイル(*.ini;)|*.ini;"
-        OpenFileDialog1.DefaultExt = "*.INI"
+        OpenFileDialog1.DefaultExt = "INI"
         OpenFileDialog1.ShowDialog()
 
         'ファイルが選択された場合、PATHを取得し表示する
