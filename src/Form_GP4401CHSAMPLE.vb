@@ -64,8 +64,6 @@ Public Class Form_GP4401CHSAMPLE
     End Sub
 
     Private Sub fnSetIniFile()
-        Dim dialog As New Form_BROWSEINI
-
         'ini ファイルのパスの指定
         m_strIniFilePath = ""
 
