@@ -386,8 +386,8 @@ Public Class Form_GP4401CHSAMPLE
     End Sub
 
     Private Sub CheckBoxAScope_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxAscope.CheckedChanged
-        ' Unchecked is 0, so both Checked and Indeterminate turn the overlay on.
-        If (CType(CheckBoxAscope.CheckState, Integer) <> 0) Then
+        ' Both Checked and Indeterminate turn the overlay on.
+        If (CheckBoxAscope.CheckState <> CheckState.Unchecked) Then
             CFviImageView1.Display.OverlayAscope.Enable = True
             CFviImageView1.Display.OverlayAscope.Active = True
         Else
