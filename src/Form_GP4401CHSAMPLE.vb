@@ -102,41 +102,27 @@ Public Class Form_GP4401CHSAMPLE
             m_video.ChangeImageSize(m_image)
 
             'フォームにパラメータの反映
-            Dim ix As Integer
-            Dim dx As Integer
-            Dim ux As UInteger
 
             ' Trigger Mode
-            ux = m_video.Trigger
-            ' UInteger to Integer narrows implicitly; a value above Integer.MaxValue throws
-            ' OverflowException here.
-            ix = ux
             ' Setting SelectedIndex fires the trigger handler, which writes the mode back and
             ' blocks for another 350 ms. The index must be 0 to 2, matching the three items added
             ' in Load; anything else throws and lands in the Catch.
-            ComboBoxTrigger.SelectedIndex = ix
+            ComboBoxTrigger.SelectedIndex = m_video.Trigger
 
             ' Video Offset
-            dx = m_video.VideoOffset
             ' Value must stay within the control's range (offset -128 to 127, exposure 1 to
             ' 3276799, threshold 0 to 255), or it throws and the remaining controls are left
             ' unset.
-            NumericUpDownOffset.Value = dx
+            NumericUpDownOffset.Value = m_video.VideoOffset
 
             ' Exposure
-            ux = m_video.ExposureTime
-            ix = ux
-            NumericUpDownExposure.Value = ix
+            NumericUpDownExposure.Value = m_video.ExposureTime
 
             ' Binarize Mode
-            ux = m_video.Binarize.Mode
-            ix = ux
-            ComboBoxBinarizeMode.SelectedIndex = ix
+            ComboBoxBinarizeMode.SelectedIndex = m_video.Binarize.Mode
 
             ' Threshold
-            ux = m_video.Binarize.Threshold
-            ix = ux
-            NumericUpDownThreshold.Value = ix
+            NumericUpDownThreshold.Value = m_video.Binarize.Threshold
 
         Catch ex As Exception
             ' Shows the device's last error code, whatever kind of exception reached this point.
